@@ -415,8 +415,10 @@ Public Class SEOindexbooster
     End Sub
     Private Sub closeprogram(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         Try
-            exitflag = True
-            Application.Exit()
+            If exitflag = False Then
+                exitflag = True
+                Application.Exit()
+            End If
         Catch ex As Exception
 
         End Try

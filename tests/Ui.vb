@@ -1,0 +1,79 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+' Drives the program's forms in the test's own process as a user would: pumps their messages, and
+' answers every message box that opens, on whichever thread, with one reply while it is in use.
+Public Class MessageBoxes
+    Implements IDisposable
+
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly reply As DialogResult
+    Private ReadOnly answered As New HashSet(Of Form)
+    Private stopping As Boolean
+
+    Public Sub New(ByVal reply As DialogResult)
+        Me.reply = reply
+        Dim watcher As New Thread(AddressOf Watch)
+        watcher.IsBackground = True
+        watcher.Start()
+    End Sub
+
+    'each box is seen as "title: text"
+    Private Sub Watch()
+        While Not stopping
+            Try
+                For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If box.GetType().Name = "MessageBoxForm" AndAlso box.IsHandleCreated AndAlso Not answered.Contains(box) Then
+                        Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
+                        SyncLock Seen
+                            Seen.Add(box.Text & ": " & text)
+                        End SyncLock
+                        answered.Add(box)
+                        box.BeginInvoke(Sub() box.DialogResult = reply)
+                    End If
+                Next
+            Catch ex As InvalidOperationException
+            End Try
+            Thread.Sleep(50)
+        End While
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        stopping = True
+    End Sub
+End Class
+
+Public Module Ui
+    'pumps the test thread's messages until done() holds; fails after the given seconds
+    Public Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 30)
+        Dim limit = Date.Now.AddSeconds(seconds)
+        While Not done()
+            If Date.Now > limit Then Throw New TimeoutException("waited " & seconds & " s")
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
+    Public Function StartProgram() As SEOindexbooster
+        Dim main As New SEOindexbooster()
+        main.Show()
+        WaitFor(Function() main.Visible)
+        Return main
+    End Function
+
+    Public Function OpenForm(Of T As Form)() As T
+        Dim found As T = Nothing
+        WaitFor(Function()
+                    found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                    Return found IsNot Nothing
+                End Function)
+        Return found
+    End Function
+
+    Public ReadOnly Property ProgramFolder As String
+        Get
+            Return Path.GetDirectoryName(GetType(SEOindexbooster).Assembly.Location)
+        End Get
+    End Property
+End Module
