@@ -21,10 +21,21 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub LicenseOpens()
+    Public Sub StartLoadsTheLocalDatabaseWhenTheWebOneIsUnreachable()
+        Dim lines = Global.SEOindexBooster.My.Resources.urls.Split({vbCrLf, vbLf}, StringSplitOptions.None).Length
+        Using main = StartProgram()
+            Assert.Equal("Loaded local database. " & lines & " urls loaded. Ready to go!", main.lblstatus.Text)
+            Assert.True(main.gobutton.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LicenseShowsTheLicenceText()
         Using main = StartProgram()
             main.LicenseAgreementToolStripMenuItem.PerformClick()
-            OpenForm(Of license)().Dispose()
+            Using licence = OpenForm(Of license)()
+                Assert.Equal(Global.SEOindexBooster.My.Resources.licence, licence.licencebox.Text)
+            End Using
         End Using
     End Sub
 
