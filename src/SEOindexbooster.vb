@@ -118,6 +118,7 @@ Public Class SEOindexbooster
                         Dim request As HttpWebRequest = WebRequest.Create("http://" & domainbox.Text)
                         request.Timeout = 10000
                         Dim response = request.GetResponse()
+                        response.Close()
                     Catch webexc As WebException
                         MsgBox("It looks like " & domainbox.Text & " is not a working url. The following error has occurred while performing a request to your url:" & ControlChars.NewLine & ControlChars.NewLine & webexc.Message.ToString & ControlChars.NewLine & ControlChars.NewLine & "Please check your url and make sure you have entered it like domain.com (without www), and try again.", vbExclamation, domainbox.Text & " is not a valid domain.")
                         Exit Sub
@@ -193,6 +194,7 @@ Public Class SEOindexbooster
                         request.Timeout = 4000
                         Try
                             Dim response = request.GetResponse()
+                            response.Close()
                             'load external page if fast mode is not enabled
                             If fastmode = 0 Then
                                 weburlbrowser.Navigate(Line)
@@ -210,6 +212,7 @@ Public Class SEOindexbooster
                             urlsdone = urlsdone + 1
                             urlstodo = loadedurls - urlsdone
                             urlsfailed = urlsfailed + 1
+                            urlssuccess = urlssuccess - 1
                             If devmode = 1 Then
                                 Dim failedrequest As String = "C:\Users\" & Environment.UserName & "\Desktop\seoindexboosterfailed.txt"
                                 Dim SW As New IO.StreamWriter(failedrequest, True)
@@ -382,6 +385,7 @@ Public Class SEOindexbooster
             request = WebRequest.Create("http://www.rankhelper.example/api/api.php?requestkey=<API_KEY>&requestfunction=stats&statsclientdatetime=" & logdate & "&statsuser=" & logusername & "&statspcname=" & logpcname & "&statswindowsversion=" & logwindowsversion & "&statsprogramversion=" & logprogramversion & "&statsdomain=" & logdomainsubmitted & "&statsurls=" & logurlscount & "&statsdb=" & logdatabaseused & "&statsculture=" & loglocale & "&statspublic=" & logpublic & "&statsmode=" & logfastmode & "")
             request.Timeout = 8000
             Dim response = request.GetResponse()
+            response.Close()
 
         Catch
         End Try

@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
 
@@ -44,6 +46,54 @@ Public Class MessageBoxes
     End Sub
 End Class
 
+' Runs the web stand-in (stubs/WebStandIn) on a free port, points this process's web requests at it,
+' and keeps the lines it logs, one a request.
+Public Class WebStandIn
+    Implements IDisposable
+
+    Public ReadOnly Log As New List(Of String)
+    Private ReadOnly server As Process
+    Private ReadOnly proxy As IWebProxy = WebRequest.DefaultWebProxy
+
+    Public Sub New()
+        Dim free As New TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        Dim port = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+        Dim start As New ProcessStartInfo("mono", Path.Combine(Stubs, "WebStandIn", "bin", "WebStandIn.exe") & " " & port)
+        start.UseShellExecute = False
+        start.RedirectStandardOutput = True
+        server = Process.Start(start)
+        AddHandler server.OutputDataReceived, Sub(sender, e)
+                                                   SyncLock Log
+                                                       If e.Data IsNot Nothing Then Log.Add(e.Data)
+                                                   End SyncLock
+                                               End Sub
+        server.BeginOutputReadLine()
+        WaitFor(Function()
+                    Try
+                        Using client As New TcpClient("127.0.0.1", port)
+                        End Using
+                        Return True
+                    Catch ex As SocketException
+                        Return False
+                    End Try
+                End Function)
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+    End Sub
+
+    Public Function Saw(ByVal line As String) As Boolean
+        SyncLock Log
+            Return Log.Contains(line)
+        End SyncLock
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WebRequest.DefaultWebProxy = proxy
+        server.Kill()
+    End Sub
+End Class
+
 Public Module Ui
     'pumps the test thread's messages until done() holds; fails after the given seconds
     Public Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 30)
@@ -74,6 +124,19 @@ Public Module Ui
     Public ReadOnly Property ProgramFolder As String
         Get
             Return Path.GetDirectoryName(GetType(SEOindexbooster).Assembly.Location)
+        End Get
+    End Property
+
+    Public ReadOnly Property Stubs As String
+        Get
+            Return Path.GetFullPath(Path.Combine(ProgramFolder, "..", "..", "..", "..", "stubs"))
+        End Get
+    End Property
+
+    'the urls of the stand-in's web database
+    Public ReadOnly Property WebDatabase As String()
+        Get
+            Return File.ReadAllLines(Path.Combine(Stubs, "www", "www.rankhelper.example", "urldb", "urldb.txt"))
         End Get
     End Property
 End Module
