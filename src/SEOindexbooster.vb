@@ -45,8 +45,6 @@ Public Class SEOindexbooster
                     AutomaticUpdater.ForceCheckForUpdate()
                 End If
             Next
-            'debug
-            Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
             webadbrowser.Navigate(adurl)
         Catch ex As Exception
 
@@ -119,7 +117,7 @@ Public Class SEOindexbooster
                         request.Timeout = 10000
                         Dim response = request.GetResponse()
                         response.Close()
-                    Catch webexc As WebException
+                    Catch webexc As Exception
                         MsgBox("It looks like " & domainbox.Text & " is not a working url. The following error has occurred while performing a request to your url:" & ControlChars.NewLine & ControlChars.NewLine & webexc.Message.ToString & ControlChars.NewLine & ControlChars.NewLine & "Please check your url and make sure you have entered it like domain.com (without www), and try again.", vbExclamation, domainbox.Text & " is not a valid domain.")
                         Exit Sub
                     End Try
@@ -133,6 +131,7 @@ Public Class SEOindexbooster
                     Try
                         lblstatus.Text = "Generating urls."
                         useddomain = domainbox.Text
+                        urlstodo = loadedurls - 1
                         urlbox.Text = Replace(urlbox.Text, "{url}", useddomain)
                     Catch
                     End Try
@@ -161,7 +160,7 @@ Public Class SEOindexbooster
     End Sub
     Private Sub dowebrequests()
         Try
-            For Each Line As String In urlbox.Lines
+            For Each Line As String In Me.Invoke(Function() urlbox.Lines)
                 If exitflag = True Then
                     Exit Sub
                 End If
@@ -171,7 +170,7 @@ Public Class SEOindexbooster
                     'increase counter and show it in the progressbar
                     Try
                         currenturl = currenturl + 1
-                        ProgressBar.Value = currenturl
+                        Me.Invoke(Sub() ProgressBar.Value = currenturl)
                         urlssuccess = urlsdone - urlsfailed
                     Catch
                     End Try
@@ -184,7 +183,7 @@ Public Class SEOindexbooster
                     End Try
                     'update time left label
                     Try
-                        lblstatus.Text = "Submitting url " & currenturl & " of " & loadedurls.ToString & ". " & urlstodo.ToString & " urls left (" & urlssuccess.ToString & " succeeded and " & urlsfailed.ToString & " failed). Approximately " & timeleft & " minutes left."
+                        Me.Invoke(Sub() lblstatus.Text = "Submitting url " & currenturl & " of " & loadedurls.ToString & ". " & urlstodo.ToString & " urls left (" & urlssuccess.ToString & " succeeded and " & urlsfailed.ToString & " failed). Approximately " & timeleft & " minutes left.")
                     Catch
                     End Try
                     ' perform web request
@@ -197,7 +196,7 @@ Public Class SEOindexbooster
                             response.Close()
                             'load external page if fast mode is not enabled
                             If fastmode = 0 Then
-                                weburlbrowser.Navigate(Line)
+                                Me.Invoke(Sub() weburlbrowser.Navigate(Line))
                                 Thread.Sleep(2000)
                             End If
                             'log succes to file if devmode is on
@@ -219,7 +218,9 @@ Public Class SEOindexbooster
                                 SW.WriteLine(Line)
                                 SW.Close()
                             End If
-                            Continue For
+                            If abortflag = False Then
+                                Continue For
+                            End If
                         End Try
                     Catch
                     End Try
@@ -230,14 +231,16 @@ Public Class SEOindexbooster
                     End If
                     'log abort if user wishes
                     If runningflag = True And abortflag = True Then
-                        lblstatus.Text = "Aborted! Press go to restart"
-                        ProgressBar.Value = 0
-                        gobutton.Text = "Go!"
-                        domainbox.ReadOnly = False
-                        gobutton.Enabled = True
-                        DatabaseToolStripMenuItem.Enabled = True
-                        runningflag = False
-                        abortflag = False
+                        Me.Invoke(Sub()
+                                      lblstatus.Text = "Aborted! Press go to restart"
+                                      ProgressBar.Value = 0
+                                      gobutton.Text = "Go!"
+                                      domainbox.ReadOnly = False
+                                      gobutton.Enabled = True
+                                      DatabaseToolStripMenuItem.Enabled = True
+                                      runningflag = False
+                                      abortflag = False
+                                  End Sub)
                         Exit Sub
                     End If
                     'quit if all urls done
@@ -249,22 +252,28 @@ Public Class SEOindexbooster
                 'count requests done for statistics
                 urlsdone = urlsdone + 1
                 urlstodo = loadedurls - urlsdone
-                Me.Refresh()
+                Me.Invoke(Sub() Me.Refresh())
             Next
         Catch
         End Try
+        'STOP PROGRAM IF USER WISHES (the form is gone)
+        If exitflag = True Then
+            Exit Sub
+        End If
         'set done layout
-        lblstatus.Text = "Done submitting " & loadedurls.ToString & " urls!"
+        Me.Invoke(Sub() lblstatus.Text = "Done submitting " & loadedurls.ToString & " urls!")
         Try
-            MsgBox("Done sending " & useddomain.ToString & " to " & loadedurls.ToString & " urls (" & urlssuccess.ToString & " urls succeeded and " & urlsfailed.ToString & " urls failed). Look back in a couple of hours on Google, and you'll find your backlinks." & ControlChars.NewLine & "If you like this program, please click one of the displayed ads, or buy me a beer via the donate button :).", vbInformation, "Done!")
+            Me.Invoke(Sub() MsgBox("Done sending " & useddomain.ToString & " to " & loadedurls.ToString & " urls (" & urlssuccess.ToString & " urls succeeded and " & urlsfailed.ToString & " urls failed). Look back in a couple of hours on Google, and you'll find your backlinks." & ControlChars.NewLine & "If you like this program, please click one of the displayed ads, or buy me a beer via the donate button :).", vbInformation, "Done!"))
         Catch
         End Try
         'allow input again
-        domainbox.ReadOnly = False
-        gobutton.Enabled = True
-        DatabaseToolStripMenuItem.Enabled = True
-        gobutton.Text = "Go!"
-        runningflag = False
+        Me.Invoke(Sub()
+                      domainbox.ReadOnly = False
+                      gobutton.Enabled = True
+                      DatabaseToolStripMenuItem.Enabled = True
+                      gobutton.Text = "Go!"
+                      runningflag = False
+                  End Sub)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -286,13 +295,13 @@ Public Class SEOindexbooster
             Dim objWebClient As New WebClient
             objWebClient.UseDefaultCredentials = True
             objWebClient.Credentials = New NetworkCredential("<USERNAME>", "<PASSWORD>")
-            Dim objStream As Stream = objWebClient.OpenRead(url)
-            Dim objReader As New StreamReader(objStream)
-            Dim objLine As String
-            objLine = ""
-            objLine = objReader.ReadToEnd
-            urlbox.Text = objLine
-            objStream.Close()
+            Using objStream As Stream = objWebClient.OpenRead(url)
+                Dim objReader As New StreamReader(objStream)
+                Dim objLine As String
+                objLine = ""
+                objLine = objReader.ReadToEnd
+                urlbox.Text = objLine
+            End Using
             databaseused = "web"
             'indicate amount of urls loaded
             loadedurls = urlbox.Lines.Length

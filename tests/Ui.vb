@@ -109,6 +109,8 @@ Public Module Ui
         Dim main As New SEOindexbooster()
         main.Show()
         WaitFor(Function() main.Visible)
+        'a control touched off its own thread throws, as under a debugger
+        Control.CheckForIllegalCrossThreadCalls = True
         Return main
     End Function
 
