@@ -1,4 +1,4 @@
-' The jobs that talk to the web, through the web stand-in.
+' Tests of what the program does on the web, through the web stand-in.
 Public Class WebTests
 
     <Fact>
